@@ -51,7 +51,7 @@ Partial Class f_zlc
         Me.tx_iris = New System.Windows.Forms.TextBox
         Me.btn_irisDW = New System.Windows.Forms.Button
         Me.btn_irisUP = New System.Windows.Forms.Button
-        Me.COM = New System.IO.Ports.SerialPort(Me.components)
+        Me.COM = New PolledSerialPort(Me.components)
         Me.tx_comRes = New System.Windows.Forms.TextBox
         Me.tx_comSend = New System.Windows.Forms.TextBox
         Me.btn_send = New System.Windows.Forms.Button
@@ -505,7 +505,7 @@ Partial Class f_zlc
     Friend WithEvents tx_iris As System.Windows.Forms.TextBox
     Friend WithEvents btn_irisDW As System.Windows.Forms.Button
     Friend WithEvents btn_irisUP As System.Windows.Forms.Button
-    Friend WithEvents COM As System.IO.Ports.SerialPort
+    Friend WithEvents COM As PolledSerialPort
     Friend WithEvents tx_comRes As System.Windows.Forms.TextBox
     Friend WithEvents tx_comSend As System.Windows.Forms.TextBox
     Friend WithEvents btn_send As System.Windows.Forms.Button
