@@ -16,12 +16,13 @@ Public Class PolledSerialPort
         MyBase.Open()
         Dim poller As New System.Threading.Thread(AddressOf Poll)
         poller.IsBackground = True
-        poller.Start()
+        poller.Start(BaseStream)
     End Sub
 
-    Private Sub Poll()
+    ''' <summary>Polls until the port closes, or is opened again with a new stream and its own poller.</summary>
+    Private Sub Poll(ByVal stream As Object)
         Try
-            While IsOpen
+            While IsOpen AndAlso BaseStream Is stream
                 If BytesToRead > 0 Then
                     ' SerialDataReceivedEventArgs has no public constructor; the handler does not read it.
                     RaiseEvent DataReceived(Me, Nothing)
