@@ -3,7 +3,7 @@ Imports System.IO
 
 Public Class f_zlc
 
-    Delegate Sub UpdateDelegate()
+    Delegate Sub UpdateDelegate(ByVal strStatus As String)
     Delegate Sub enableDelegate()
 
     ''' <summary>
@@ -38,7 +38,6 @@ Public Class f_zlc
     Private COMSelected As Object = False
     Private COMPort As String = "COM7"
     Private DEMO_MODE As Boolean = False
-    Private strStatus As String = ""
     Private booting As Boolean = True
     Private PosZoom As Integer = 0
     Private PosFocus As Integer = 0
@@ -133,7 +132,7 @@ Public Class f_zlc
             With COM
                 .PortName = COMPort
                 .Parity = Parity.None
-                .BaudRate = 9600
+                .BaudRate = 38400
                 .DataBits = 8
                 .StopBits = StopBits.One
                 .Open()
@@ -259,11 +258,9 @@ Public Class f_zlc
 
         Try
             recvData = COM.ReadLine
-            ' strStatus is shared with COM_SEND and UpdateData. Invoke waits for UpdateData, so
-            ' this text is logged before anything overwrites it.
-            strStatus = "<" & recvData & vbCrLf
-
-            Me.Invoke(New UpdateDelegate(AddressOf UpdateData))
+            ' The line is handed to UpdateData as its argument, so a command sent meanwhile from
+            ' the UI thread cannot overwrite it.
+            Me.Invoke(New UpdateDelegate(AddressOf UpdateData), "<" & recvData & vbCrLf)
             ' Any line containing "ZLC" triggers a position read, whatever the classification
             ' below decides.
             If recvData.IndexOf("ZLC") <> -1 Then
@@ -283,11 +280,9 @@ Public Class f_zlc
                 PosZoom = Integer.Parse(sbuf(1))
                 PosFocus = Integer.Parse(sbuf(2))
                 PosIris = Integer.Parse(sbuf(3))
-                ' Cleared so that the second UpdateData refreshes the positions without echoing
+                ' Empty, so that the second UpdateData refreshes the positions without echoing
                 ' the line again.
-                strStatus = ""
-
-                Me.Invoke(New UpdateDelegate(AddressOf UpdateData))
+                Me.Invoke(New UpdateDelegate(AddressOf UpdateData), "")
             ElseIf zCMD = ZoomRetCMD.move_a OrElse zCMD = ZoomRetCMD.move_z OrElse zCMD = ZoomRetCMD.move_f OrElse zCMD = ZoomRetCMD.move_i Then
                 ' A move reply ends the lock set by a slider release: positions are read back and
                 ' the controls are re-enabled.
@@ -314,8 +309,7 @@ Public Class f_zlc
 
         Catch ex As Exception
             ' The full exception text goes to the console instead of escaping the receive thread.
-            strStatus = ex.ToString
-            Me.Invoke(New UpdateDelegate(AddressOf UpdateData))
+            Me.Invoke(New UpdateDelegate(AddressOf UpdateData), ex.ToString)
         End Try
 
     End Sub
@@ -336,10 +330,9 @@ Public Class f_zlc
             COM.Write(strCMD)
         End If
 
-        strStatus = ">" & strCMD & vbCrLf
         ' COM_SEND is called from both the UI thread and the receive thread, and Invoke runs
         ' UpdateData synchronously in either case.
-        Me.Invoke(New UpdateDelegate(AddressOf UpdateData))
+        Me.Invoke(New UpdateDelegate(AddressOf UpdateData), ">" & strCMD & vbCrLf)
     End Sub
 
     '送信ボタン
@@ -409,12 +402,12 @@ Public Class f_zlc
         ' The position is set locally before any reply so the slider stays where it was released.
         ' The read_a that follows the move reply corrects it.
         PosIris = nVal
-        UpdateData()
+        UpdateData("")
         tb_irisDown = False
 
         ' Sliders and jog buttons stay disabled until a move or Err reply arrives. The text boxes
-        ' are not locked.
-        disableControl()
+        ' are not locked. While no port is open nothing is sent, so nothing is locked.
+        If COM.IsOpen Then disableControl()
 
     End Sub
 
@@ -438,10 +431,10 @@ Public Class f_zlc
 
         COM_SEND("move_f," & stVal)
         PosFocus = nVal
-        UpdateData()
+        UpdateData("")
         tb_focusDown = False
 
-        disableControl()
+        If COM.IsOpen Then disableControl()
 
     End Sub
 
@@ -465,36 +458,40 @@ Public Class f_zlc
 
         COM_SEND("move_z," & stVal)
         PosZoom = nVal
-        UpdateData()
+        UpdateData("")
         tb_zoomDown = False
 
-        disableControl()
+        If COM.IsOpen Then disableControl()
 
     End Sub
 
     Private Sub tx_zoom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tx_zoom.KeyPress
-        If e.KeyChar = ChrW(Keys.Return) Then
-            PosZoom = Integer.Parse(tx_zoom.Text)
+        Dim nVal As Integer
+        ' Only a whole number that the slider can show is sent; other text is left in the box.
+        If e.KeyChar = ChrW(Keys.Return) AndAlso Integer.TryParse(tx_zoom.Text, nVal) AndAlso nVal >= tb_zoom.Minimum AndAlso nVal <= tb_zoom.Maximum Then
+            PosZoom = nVal
             COM_SEND("move_z," & tx_zoom.Text)
         End If
 
     End Sub
 
     Private Sub tx_focus_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tx_focus.KeyPress
-        If e.KeyChar = ChrW(Keys.Return) Then
-            PosFocus = Integer.Parse(tx_focus.Text)
+        Dim nVal As Integer
+        If e.KeyChar = ChrW(Keys.Return) AndAlso Integer.TryParse(tx_focus.Text, nVal) AndAlso nVal >= tb_focus.Minimum AndAlso nVal <= tb_focus.Maximum Then
+            PosFocus = nVal
             COM_SEND("move_f," & tx_focus.Text)
         End If
     End Sub
 
     Private Sub tx_iris_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tx_iris.KeyPress
-        If e.KeyChar = ChrW(Keys.Return) Then
-            PosIris = Integer.Parse(tx_iris.Text)
+        Dim nVal As Integer
+        If e.KeyChar = ChrW(Keys.Return) AndAlso Integer.TryParse(tx_iris.Text, nVal) AndAlso nVal >= tb_iris.Minimum AndAlso nVal <= tb_iris.Maximum Then
+            PosIris = nVal
             COM_SEND("move_i," & tx_iris.Text)
         End If
     End Sub
 
-    Private Sub UpdateData()
+    Private Sub UpdateData(ByVal strStatus As String)
         tx_comRes.AppendText(strStatus)
 
         Dim f As Integer

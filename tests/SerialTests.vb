@@ -18,8 +18,7 @@ Public Class SerialTests
 
     ''' <summary>
     ''' Waits for the replies to the read sent on opening the port and to the one that the device's
-    ''' "ZLC" line asks for. The window logs through one shared field, so a test acts only once the
-    ''' device is quiet.
+    ''' "ZLC" line asks for, so that a test acts once the device is quiet.
     ''' </summary>
     Private Sub AwaitBothReads()
         Assert.True(WaitFor(Function() window.tx_comRes.Lines.Count(Function(l) l.StartsWith("<read_a,")) = 2), "the positions were not read")
@@ -56,6 +55,7 @@ Public Class SerialTests
         AwaitBothReads()
         Assert.Equal({500, 300, 200}, Positions())
         Assert.True(window.COM.IsOpen)
+        Assert.Equal(38400, window.COM.BaudRate)
         Using answering As Timer = AnswerMessageBoxes("OK", captions)
             window.cb_com.SelectedItem = "non"
             Idle(200)
@@ -137,16 +137,19 @@ Public Class SerialTests
     End Sub
 
     <Fact>
-    Public Sub AnErrReplyUnlocksTheSliders()
-        ' Released before any port is open, the slider sends nothing and stays locked.
+    Public Sub AnErrReplyUnlocksTheSlidersAndNothingSentLocksNothing()
+        ' Released before any port is open, the slider sends nothing and locks nothing.
         window = OpenWindow(Nothing, captions)
         window.tb_iris.Value = 700
         Release(window.tb_iris)
+        Assert.True(window.tb_iris.Enabled AndAlso window.btn_zoomDW.Enabled)
         window.cb_com.SelectedItem = LensDevice.Port
         AwaitBothReads()
+        ' The device answers Err to a position past 1000.
+        window.tb_iris.Maximum = 2000
+        window.tb_iris.Value = 1500
+        Release(window.tb_iris)
         Assert.False(window.tb_iris.Enabled)
-        window.tx_comSend.Text = "no_such_command"
-        window.btn_send.PerformClick()
         Assert.True(WaitFor(Function() window.tb_iris.Enabled AndAlso window.btn_zoomDW.Enabled))
         Assert.True(Logged("<Err"))
     End Sub
@@ -154,10 +157,16 @@ Public Class SerialTests
     <Fact>
     Public Sub EnterInAPositionBoxMovesThatAxis()
         OpenWithIni()
+        ' Text that is no position the slider can show is not sent.
+        For Each text As String In {"abc", "1500"}
+            window.tx_focus.Text = text
+            PressEnter(window.tx_focus)
+        Next
         window.tx_focus.Text = "250"
         PressEnter(window.tx_focus)
         Assert.True(WaitFor(Function() Logged("<move_f")))
         Assert.True(WaitFor(Function() Positions().SequenceEqual({500, 250, 200})))
+        Assert.Equal({">move_f,250"}, window.tx_comRes.Lines.Where(Function(l) l.StartsWith(">move_f")))
     End Sub
 
     <Fact>
