@@ -494,12 +494,8 @@ Public Class f_zlc
     Private Sub UpdateData(ByVal strStatus As String)
         tx_comRes.AppendText(strStatus)
 
-        Dim f As Integer
-
         ' Removes only the first line per call, keeping the console near 100 lines.
         If tx_comRes.Lines.Length > 100 Then
-            Dim temp As String = tx_comRes.Text
-            f = tx_comRes.Text.IndexOf(vbCrLf)
             tx_comRes.Text = tx_comRes.Text.Substring(tx_comRes.Text.IndexOf(vbCrLf) + 2, tx_comRes.Text.Length - (tx_comRes.Text.IndexOf(vbCrLf) + 2))
         End If
         tx_comRes.SelectionStart = tx_comRes.Text.Length
