@@ -197,7 +197,7 @@ Public Class f_zlc
     ''' "init_a_done" must stay ahead of the init_a_z/f/i tests. "Err" is matched case-sensitively,
     ''' and anything unmatched is standby.
     ''' </summary>
-    Private Function getZoommCmd(ByRef strDT As String) As ZoomRetCMD
+    Private Function getZoomCmd(ByRef strDT As String) As ZoomRetCMD
         Dim retCMD As Integer = 0
 
         If strDT.IndexOf("read_a") <> -1 Then
@@ -267,7 +267,7 @@ Public Class f_zlc
                 COM_SEND("read_a")
             End If
 
-            Dim zCMD As ZoomRetCMD = getZoommCmd(recvData)
+            Dim zCMD As ZoomRetCMD = getZoomCmd(recvData)
 
             If zCMD = ZoomRetCMD.standby Then
                 Exit Sub
